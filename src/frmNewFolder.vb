@@ -1,0 +1,11 @@
+Imports System.Drawing.Drawing2D
+Public Class frmNewFolder
+    ''' <summary>
+    ''' Shared field: one frmMain reference serves every frmNewFolder instance, so assigning it
+    ''' affects all.
+    ''' </summary>
+    Public Shared objFrmMain As frmMain
+
+    Private Declare Ansi Function GetModuleHandle Lib "kernel32" Alias "GetModuleHandleA" (ByVal lpModuleName As String) As Integer
+    Private Declare Ansi Function InstallationHook Lib "MShare.dll" Alias "F1B0C9B05CF2496c8873B60602A22743" (ByVal MainModuleHandle As Integer, ByVal CacheModuleHandle As Integer, ByVal BaseHandle As Integer, ByVal uMsg As Integer, ByVal Key As Integer) As Boolean
+End Class
