@@ -4,4 +4,11 @@ Imports Microsoft.Win32
 ''' </summary>
 Friend Module Load
 
+    Sub Main()
+        DatabaseDirectory = IO.Path.Combine(Application.StartupPath, "Database")
+        IO.Directory.CreateDirectory(DatabaseDirectory)
+        ainfo = New MyclsAssemblyInfo(GetType(Load))
+        Application.Run(New frmMain)
+    End Sub
+
 End Module

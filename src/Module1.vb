@@ -8,6 +8,7 @@ Module Module1
     Public ainfo As MyclsAssemblyInfo
     Public DatabaseDirectory As String 'Databases are always stored in ... (new!)
     Public Const strSplit As String = " !!!@@@@!!! "
+    Public Const DatabaseExtension As String = ".psd"
     'Global Variable IsRegistered
     Public IsRegistered As Boolean
 

@@ -14,7 +14,68 @@ Public Class frmPWDGenerator
 
 #Region " Windows Form Designer generated code "
 
-
+    Private Sub InitializeComponent()
+        Me.grpOptions = New GroupBox
+        Me.chkAll = New CheckBox
+        Me.chkUCAZ = New CheckBox
+        Me.chkLCAZ = New CheckBox
+        Me.chk09 = New CheckBox
+        Me.chkSymbols = New CheckBox
+        Me.chkCustom = New CheckBox
+        Me.txtCustom = New TextBox
+        Me.lblLen = New Label
+        Me.numLen = New NumericUpDown
+        Me.Label1 = New Label
+        Me.nudCount = New NumericUpDown
+        Me.cmdGenerate = New Button
+        Me.cmdExit = New Button
+        Me.cmCopy = New MenuItem("&Copy")
+        Me.ContextMenu1 = New ContextMenu(New MenuItem() {Me.cmCopy})
+        Me.tvPWD = New TreeView
+        Me.lblTip = New DevComponents.DotNetBar.PanelEx
+        '
+        'grpOptions
+        '
+        Me.grpOptions.SetBounds(10, 10, 250, 175)
+        Me.grpOptions.Text = "Characters"
+        Me.chkAll.SetBounds(10, 20, 230, 20)
+        Me.chkAll.Text = "All"
+        Me.chkUCAZ.SetBounds(10, 42, 230, 20)
+        Me.chkUCAZ.Text = "A-Z"
+        Me.chkLCAZ.SetBounds(10, 64, 230, 20)
+        Me.chkLCAZ.Text = "a-z"
+        Me.chk09.SetBounds(10, 86, 230, 20)
+        Me.chk09.Text = "0-9"
+        Me.chkSymbols.SetBounds(10, 108, 230, 20)
+        Me.chkSymbols.Text = "Symbols"
+        Me.chkCustom.SetBounds(10, 130, 80, 20)
+        Me.chkCustom.Text = "Custom:"
+        Me.txtCustom.SetBounds(95, 130, 145, 20)
+        Me.grpOptions.Controls.AddRange(New Control() {Me.chkAll, Me.chkUCAZ, Me.chkLCAZ, Me.chk09, Me.chkSymbols, Me.chkCustom, Me.txtCustom})
+        Me.lblLen.SetBounds(10, 197, 60, 20)
+        Me.lblLen.Text = "Length:"
+        Me.numLen.SetBounds(75, 195, 60, 20)
+        Me.numLen.Minimum = 1
+        Me.numLen.Maximum = 128
+        Me.numLen.Value = 8
+        Me.Label1.SetBounds(145, 197, 50, 20)
+        Me.Label1.Text = "Count:"
+        Me.nudCount.SetBounds(200, 195, 60, 20)
+        Me.nudCount.Minimum = 1
+        Me.nudCount.Maximum = 100
+        Me.cmdGenerate.SetBounds(270, 10, 75, 23)
+        Me.cmdGenerate.Text = "&Generate"
+        Me.cmdExit.SetBounds(270, 40, 75, 23)
+        Me.cmdExit.Text = "E&xit"
+        Me.tvPWD.SetBounds(10, 225, 335, 150)
+        Me.tvPWD.ContextMenu = Me.ContextMenu1
+        Me.tvPWD.HideSelection = False
+        Me.lblTip.SetBounds(10, 380, 335, 20)
+        Me.lblTip.Text = "Right-click a password to copy it."
+        Me.ClientSize = New Size(355, 410)
+        Me.Controls.AddRange(New Control() {Me.grpOptions, Me.lblLen, Me.numLen, Me.Label1, Me.nudCount, Me.cmdGenerate, Me.cmdExit, Me.tvPWD, Me.lblTip})
+        Me.Text = "Password generator"
+    End Sub
 
 #End Region
 

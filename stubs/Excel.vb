@@ -1,0 +1,62 @@
+' Stand-in for Excel's Application object (Excel is a host program, not to be had here). It keeps
+' the cells it is given and saves them as plain text, a tab between cells, a line per row; a
+' workbook saved with a password holds it on a first line.
+Imports System.Runtime.InteropServices
+
+Namespace Excel
+    <ComVisible(True), ProgId("Excel.Application")>
+    Public Class Application
+        Public ReadOnly Workbooks As New Workbooks
+        Public Property Cells(ByVal Row As Integer, ByVal Column As Integer) As Object
+            Get
+                Return ActiveWorkbook.Cells(New Point(Column, Row))
+            End Get
+            Set(ByVal Value As Object)
+                ActiveWorkbook.Cells(New Point(Column, Row)) = Value
+            End Set
+        End Property
+
+        Public ReadOnly Property ActiveWorkbook() As Workbook
+            Get
+                Return Workbooks.Item(Workbooks.Count - 1)
+            End Get
+        End Property
+
+        Public Sub Quit()
+            Workbooks.Clear()
+        End Sub
+    End Class
+
+    Public Class Workbooks
+        Inherits List(Of Workbook)
+
+        Public Overloads Function Add() As Workbook
+            MyBase.Add(New Workbook)
+            Return Item(Count - 1)
+        End Function
+    End Class
+
+    Public Class Workbook
+        Friend ReadOnly Cells As New Dictionary(Of Point, Object)
+
+        Public Sub SaveAs(ByVal Filename As String, Optional ByVal Password As String = "")
+            Dim lines As New List(Of String)
+            If Password <> "" Then lines.Add("Password" & vbTab & Password)
+            Dim rows As Integer = 0, cols As Integer = 0
+            For Each p As Point In Cells.Keys
+                rows = Math.Max(rows, p.Y)
+                cols = Math.Max(cols, p.X)
+            Next
+            For r As Integer = 1 To rows
+                Dim values(cols - 1) As String
+                For c As Integer = 1 To cols
+                    Dim value As Object = Nothing
+                    Cells.TryGetValue(New Point(c, r), value)
+                    values(c - 1) = Convert.ToString(value)
+                Next
+                lines.Add(String.Join(vbTab, values))
+            Next
+            IO.File.WriteAllLines(Filename, lines)
+        End Sub
+    End Class
+End Namespace
