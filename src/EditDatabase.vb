@@ -161,7 +161,8 @@ Public Class EditDatabase
     End Sub
 
     ''' <summary>
-    ''' Fills tv with the folders, each node's Tag its folder's index.
+    ''' Fills tv with the folders, each node's Tag its folder's index, and selects the folder shown
+    ''' before, or the first.
     ''' </summary>
     Public Sub FillFolder(ByVal tv As TreeView)
         Dim dicNode As New Dictionary(Of String, TreeNode)
@@ -175,6 +176,11 @@ Public Class EditDatabase
             dicNode(strLocation).Tag = i
         Next
         tv.ExpandAll()
+        If objTreeNode IsNot Nothing Then
+            tv.SelectedNode = dicNode(arrFiled(CInt(objTreeNode.Tag)).LocationName(0))
+        ElseIf tv.Nodes.Count > 0 Then
+            tv.SelectedNode = tv.Nodes(0)
+        End If
     End Sub
 
     ''' <summary>

@@ -28,4 +28,44 @@ Public Class ValidPWDAndName
     Private Declare Function GetKeyboardState Lib "user32" Alias "GetKeyboardState" (ByRef pbKeyState As Byte) As Integer
 #End Region
 
+    Public Sub New(Optional ByVal txtPWD1 As TextBox = Nothing, Optional ByVal txtPWD2 As TextBox = Nothing)
+        mTxtPWD1 = txtPWD1
+        mTxtPWD2 = txtPWD2
+        objEditBalloon = New BalloonTip.EditBalloon
+        mTimer = New System.Windows.Forms.Timer
+        mTimer.Interval = 4000
+    End Sub
+
+    ''' <summary>
+    ''' A database's name must not be empty, nor another database's name already.
+    ''' </summary>
+    Public Function IsValidName(ByVal txtName As TextBox) As Boolean
+        If txtName.Text.Trim = "" Then Return ShowMessage(txtName, "Please enter a name.")
+        If New OpenDatabase().FindPos(txtName.Text) <> -1 Then Return ShowMessage(txtName, "A database of this name exists already.")
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' The password must not be empty, and typed the same twice.
+    ''' </summary>
+    Public Function IsValidPWD() As Boolean
+        If mTxtPWD1.Text = "" Then Return ShowMessage(mTxtPWD1, "Please enter a password.")
+        If mTxtPWD1.Text <> mTxtPWD2.Text Then Return ShowMessage(mTxtPWD2, "The two passwords differ.")
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Shows strMessage at ctl for a while, and gives False.
+    ''' </summary>
+    Public Function ShowMessage(ByVal ctl As Control, ByVal strMessage As String) As Boolean
+        objEditBalloon.Show(ctl, strMessage)
+        mTimer.Start()
+        Return False
+    End Function
+
+    Private Sub mTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles mTimer.Tick
+        mTimer.Stop()
+        objEditBalloon.Hide()
+    End Sub
+
 End Class

@@ -116,7 +116,6 @@ Partial Public Class frmMain
         currTVDIndex = tvDatabase.SelectedNode.Index
         objEditDatabase(currTVDIndex) = New EditDatabase(objOpenDatabase(tvDatabase.SelectedNode.Text))
         CurrentDatabase.FillFolder(tvFolder)
-        If tvFolder.Nodes.Count > 0 Then tvFolder.SelectedNode = tvFolder.Nodes(0)
     End Sub
 
     ''' <summary>
