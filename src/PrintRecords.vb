@@ -32,7 +32,6 @@ Public Class PrintRecords
     End Property
 
     'Aus dem LV werden die Überschriften geholt.
-    'Nicht verwendet.
     Public WriteOnly Property GetRecordTitle() As Object
         Set(ByVal Value As Object)
             Me.mRecordTitle = Value
@@ -58,6 +57,43 @@ Public Class PrintRecords
     Private mRecords As Object
     Private mRecordTitle As Object
     Private mPrintPageNum As Boolean
+    Private mRecordIndex As Integer
+
+#End Region
+
+#Region " Printing "
+
+    Private Sub pdoc_BeginPrint(ByVal sender As Object, ByVal e As PrintEventArgs) Handles pdoc.BeginPrint
+        pageNum = 0
+        mRecordIndex = 0
+    End Sub
+
+    ''' <summary>
+    ''' Draws the folder's name, then as many records, each value with its field name, as the page
+    ''' holds, and the page number at the foot if asked.
+    ''' </summary>
+    Private Sub pdoc_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles pdoc.PrintPage
+        Dim objFont As New Font(FontFamily.GenericSansSerif, 10)
+        Dim y As Single = e.MarginBounds.Top
+        pageNum += 1
+        strTitle = mFolderName
+        e.Graphics.DrawString(strTitle, New Font(objFont, FontStyle.Bold), Brushes.Black, e.MarginBounds.Left, y)
+        y += objFont.GetHeight(e.Graphics) * 2
+        Dim yFirst As Single = y
+        Do While mRecordIndex < mRecords.Length
+            strText = ""
+            For i As Integer = 0 To mRecordTitle.Length - 1
+                strText &= mRecordTitle(i) & ": " & mRecords(mRecordIndex)(i) & vbCrLf
+            Next
+            Dim fHeight As Single = e.Graphics.MeasureString(strText, objFont, e.MarginBounds.Width).Height
+            If y + fHeight > e.MarginBounds.Bottom AndAlso y > yFirst Then Exit Do
+            e.Graphics.DrawString(strText, objFont, Brushes.Black, New RectangleF(e.MarginBounds.Left, y, e.MarginBounds.Width, fHeight))
+            y += fHeight + objFont.GetHeight(e.Graphics)
+            mRecordIndex += 1
+        Loop
+        If mPrintPageNum Then e.Graphics.DrawString("Page " & pageNum, objFont, Brushes.Black, e.MarginBounds.Left, e.MarginBounds.Bottom)
+        e.HasMorePages = mRecordIndex < mRecords.Length
+    End Sub
 
 #End Region
 

@@ -226,11 +226,11 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' The records of the selected folder, or only the selected ones.
+    ''' The values of the selected folder's records, or of the selected ones.
     ''' </summary>
-    Friend Function GetRecords(ByVal blnSelected As Boolean) As ListViewItem()
-        If blnSelected Then Return livRecord.SelectedItems.Cast(Of ListViewItem).ToArray
-        Return livRecord.Items.Cast(Of ListViewItem).ToArray
+    Friend Function GetRecords(ByVal blnSelected As Boolean) As String()()
+        Dim objItems As IEnumerable = If(blnSelected, CType(livRecord.SelectedItems, IEnumerable), livRecord.Items)
+        Return objItems.Cast(Of ListViewItem).Select(Function(o) o.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text).ToArray).ToArray
     End Function
 
     ''' <summary>

@@ -24,4 +24,38 @@ Partial Class frmPrint
     Friend WithEvents rbSelRecord As System.Windows.Forms.RadioButton
     Friend WithEvents chkPrintPageNum As System.Windows.Forms.CheckBox
 
+    Private Sub InitializeComponent()
+        Me.GroupBox1 = New GroupBox
+        Me.rbCurFolder = New RadioButton
+        Me.rbSelRecord = New RadioButton
+        Me.chkPrintPageNum = New CheckBox
+        Me.btnPageSetup = New Button
+        Me.btnPreview = New Button
+        Me.btnPrint = New Button
+        Me.btnCancel = New Button
+        Me.GroupBox1.SetBounds(10, 10, 200, 75)
+        Me.GroupBox1.Text = "Print"
+        Me.rbCurFolder.SetBounds(10, 20, 180, 20)
+        Me.rbCurFolder.Text = "The current folder"
+        Me.rbCurFolder.Checked = True
+        Me.rbSelRecord.SetBounds(10, 45, 180, 20)
+        Me.rbSelRecord.Text = "The selected records"
+        Me.GroupBox1.Controls.AddRange(New Control() {Me.rbCurFolder, Me.rbSelRecord})
+        Me.chkPrintPageNum.SetBounds(10, 95, 200, 20)
+        Me.chkPrintPageNum.Text = "Page numbers"
+        Me.btnPageSetup.SetBounds(220, 10, 85, 23)
+        Me.btnPageSetup.Text = "Page setup..."
+        Me.btnPreview.SetBounds(220, 40, 85, 23)
+        Me.btnPreview.Text = "Preview..."
+        Me.btnPrint.SetBounds(220, 70, 85, 23)
+        Me.btnPrint.Text = "Print..."
+        Me.btnCancel.SetBounds(220, 100, 85, 23)
+        Me.btnCancel.Text = "Close"
+        Me.btnCancel.DialogResult = DialogResult.Cancel
+        Me.CancelButton = Me.btnCancel
+        Me.ClientSize = New Size(315, 130)
+        Me.Controls.AddRange(New Control() {Me.GroupBox1, Me.chkPrintPageNum, Me.btnPageSetup, Me.btnPreview, Me.btnPrint, Me.btnCancel})
+        Me.Text = "Print records"
+    End Sub
+
 End Class
