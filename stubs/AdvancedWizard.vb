@@ -12,10 +12,10 @@ Namespace ScbSoftware.Windows.Forms
         Public Event Cancel As EventHandler
 
         Public ReadOnly Pages As New List(Of WizardPage)
-        Friend WithEvents btnBack As New Button With {.Text = "< Back"}
-        Friend WithEvents btnNext As New Button With {.Text = "Next >"}
-        Friend WithEvents btnFinish As New Button With {.Text = "Finish"}
-        Friend WithEvents btnCancel As New Button With {.Text = "Cancel"}
+        Public WithEvents btnBack As New Button With {.Text = "< Back"}
+        Public WithEvents btnNext As New Button With {.Text = "Next >"}
+        Public WithEvents btnFinish As New Button With {.Text = "Finish"}
+        Public WithEvents btnCancel As New Button With {.Text = "Cancel"}
         Private mPageIndex As Integer
 
         Public Sub New()

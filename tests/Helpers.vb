@@ -6,7 +6,7 @@
 Public MustInherit Class MainWindowTest
     Implements IDisposable
 
-    Protected ReadOnly frm As frmMain
+    Protected frm As frmMain
 
     Protected Sub New()
         DatabaseDirectory = Path.Combine(Path.GetTempPath(), "pstest" & Guid.NewGuid.ToString("N"))
@@ -43,6 +43,17 @@ Public MustInherit Class MainWindowTest
         File.WriteAllLines(strFile, {Join({strName, strPWD, "about " & strName}, strSplit)}.Concat(arrLine.Select(Function(l) l.Replace("|", strSplit))))
         Return strFile
     End Function
+
+    Protected Shared Function Names(ByVal objItems As IEnumerable) As String()
+        Return objItems.Cast(Of Object).Select(Function(o) CStr(CallByName(o, "Text", CallType.Get))).ToArray
+    End Function
+
+    ''' <summary>
+    ''' Raises an event of ctl as a user's action would, through its protected On method.
+    ''' </summary>
+    Protected Shared Sub Raise(ByVal ctl As Control, ByVal strMethod As String, ByVal e As EventArgs)
+        ctl.GetType.GetMethod(strMethod, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {e})
+    End Sub
 
     Protected Sub OpenDatabase(ByVal strName As String, ByVal strPWD As String)
         frm.tvDatabase.SelectedNode = frm.tvDatabase.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = strName)
