@@ -74,10 +74,13 @@ Public Class PrintRecords
     ''' </summary>
     Private Sub pdoc_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles pdoc.PrintPage
         Dim objFont As New Font(FontFamily.GenericSansSerif, 10)
-        Dim y As Single = e.MarginBounds.Top
+        ' Drawn in points; MarginBounds is in hundredths of an inch.
+        e.Graphics.PageUnit = GraphicsUnit.Point
+        Dim rcPage As New RectangleF(e.MarginBounds.X * 0.72F, e.MarginBounds.Y * 0.72F, e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
+        Dim y As Single = rcPage.Top
         pageNum += 1
         strTitle = mFolderName
-        e.Graphics.DrawString(strTitle, New Font(objFont, FontStyle.Bold), Brushes.Black, e.MarginBounds.Left, y)
+        e.Graphics.DrawString(strTitle, New Font(objFont, FontStyle.Bold), Brushes.Black, rcPage.Left, y)
         y += objFont.GetHeight(e.Graphics) * 2
         Dim yFirst As Single = y
         Do While mRecordIndex < mRecords.Length
@@ -85,13 +88,13 @@ Public Class PrintRecords
             For i As Integer = 0 To mRecordTitle.Length - 1
                 strText &= mRecordTitle(i) & ": " & mRecords(mRecordIndex)(i) & vbCrLf
             Next
-            Dim fHeight As Single = e.Graphics.MeasureString(strText, objFont, e.MarginBounds.Width).Height
-            If y + fHeight > e.MarginBounds.Bottom AndAlso y > yFirst Then Exit Do
-            e.Graphics.DrawString(strText, objFont, Brushes.Black, New RectangleF(e.MarginBounds.Left, y, e.MarginBounds.Width, fHeight))
+            Dim fHeight As Single = e.Graphics.MeasureString(strText, objFont).Height
+            If y + fHeight > rcPage.Bottom AndAlso y > yFirst Then Exit Do
+            e.Graphics.DrawString(strText, objFont, Brushes.Black, rcPage.Left, y)
             y += fHeight + objFont.GetHeight(e.Graphics)
             mRecordIndex += 1
         Loop
-        If mPrintPageNum Then e.Graphics.DrawString("Page " & pageNum, objFont, Brushes.Black, e.MarginBounds.Left, e.MarginBounds.Bottom)
+        If mPrintPageNum Then e.Graphics.DrawString("Page " & pageNum, objFont, Brushes.Black, rcPage.Left, rcPage.Bottom)
         e.HasMorePages = mRecordIndex < mRecords.Length
     End Sub
 
