@@ -9,9 +9,7 @@ Imports System.Reflection
 <Assembly: BuyNowLink("http://localhost/buynow")>
 <Assembly: Runtime.CompilerServices.InternalsVisibleTo("PasswordStorage.Tests")>
 
-''' <summary>
-''' An assembly attribute carrying the link where the program is bought.
-''' </summary>
+' An assembly attribute carrying the link where the program is bought.
 <AttributeUsage(AttributeTargets.Assembly)>
 Public Class BuyNowLinkAttribute
     Inherits Attribute

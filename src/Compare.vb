@@ -3,9 +3,7 @@ Imports System.Text.RegularExpressions
 
 Namespace Global.Microsoft.VisualBasic
 
-    ''' <summary>
-    ''' Compares element 0 of a string array with element 1 and sets the result to -1, 0 or 1.
-    ''' </summary>
+    ' Compares element 0 of a string array with element 1 and sets the result to -1, 0 or 1.
     Friend Module Compare
 
         Public Sub CompareStringArray(ByVal arrStrings() As String, ByVal blnFromLeftToDiff As Boolean, ByRef nResult As Integer, ByVal nCompareMethod As CompareMethod, ByVal oCulture As CultureInfo)
@@ -45,9 +43,7 @@ Namespace Global.Microsoft.VisualBasic
             Return Math.Sign(oCulture.CompareInfo.Compare(strX, strY, CompareOptions.IgnoreCase))
         End Function
 
-        ''' <summary>
-        ''' A value that is no number or date comes before any that is.
-        ''' </summary>
+        ' A value that is no number or date comes before any that is.
         Private Function CompareParsed(ByVal blnX As Boolean, ByVal blnY As Boolean, ByVal nValueResult As Integer) As Integer
             If blnX AndAlso blnY Then Return Math.Sign(nValueResult)
             Return blnX.CompareTo(blnY)

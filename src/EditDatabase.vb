@@ -44,8 +44,8 @@ Public Class EditDatabase
             Return objDatabaseFile.DatabaseName
         End Get
         Set(ByVal Value As String)
-            isChanged = isChanged OrElse Value <> objDatabaseFile.DatabaseName
             objDatabaseFile.DatabaseName = Value
+            isChanged = True
         End Set
     End Property
 
@@ -54,16 +54,14 @@ Public Class EditDatabase
             Return objDatabaseFile.DatabaseDescription
         End Get
         Set(ByVal Value As String())
-            isChanged = isChanged OrElse Join(Value, vbLf) <> Join(objDatabaseFile.DatabaseDescription, vbLf)
             objDatabaseFile.DatabaseDescription = Value
+            isChanged = True
         End Set
     End Property
 
-    ''' <summary>
-    ''' Reads the database file, if there is one: its first line holds name, password and
-    ''' description; a line "F" a folder (location, style, then each field's name and type), each
-    ''' line "R" after it a record of that folder. The values are joined by strSplit.
-    ''' </summary>
+    ' Reads the database file, if there is one: its first line holds name, password and
+    ' description; a line "F" a folder (location, style, then each field's name and type), each
+    ' line "R" after it a record of that folder. The values are joined by strSplit.
     Public Sub New(ByVal strFileName As String)
         FileName = strFileName
         arrFiled = New Field() {}
@@ -84,9 +82,7 @@ Public Class EditDatabase
         isChanged = False
     End Sub
 
-    ''' <summary>
-    ''' Writes a new database from the wizard objFrmNew, with the folders chosen there.
-    ''' </summary>
+    ' Writes a new database from the wizard objFrmNew, with the folders chosen there.
     Public Sub CreateDatabase()
         With objFrmNew
             objDatabaseFile.DatabaseName = .txtDatabaseName.Text
@@ -100,10 +96,8 @@ Public Class EditDatabase
         Save()
     End Sub
 
-    ''' <summary>
-    ''' Adds a folder whose fields are the items of liv (name, and type as enuListViewColumnType).
-    ''' strLocation is the folder's path in tvFolder.
-    ''' </summary>
+    ' Adds a folder whose fields are the items of liv (name, and type as enuListViewColumnType).
+    ' strLocation is the folder's path in tvFolder.
     Public Sub AddFolder(ByVal strLocation As String, ByVal strStyle As String, ByVal liv As ListView)
         Dim strLine As String = "F" & strSplit & strLocation & strSplit & strStyle
         For cusFieldIndex = 1 To CByte(liv.Items.Count)
@@ -142,9 +136,7 @@ Public Class EditDatabase
         End Get
     End Property
 
-    ''' <summary>
-    ''' Adds a record to folder iFolder, its values in the order of the folder's fields.
-    ''' </summary>
+    ' Adds a record to folder iFolder, its values in the order of the folder's fields.
     Public Sub AddRecord(ByVal iFolder As Integer, ByVal arrValue() As String)
         With arrFiled(iFolder).LVItem(0)
             ReDim Preserve .LVItem(.LVItem.Length)
@@ -160,10 +152,8 @@ Public Class EditDatabase
         isChanged = True
     End Sub
 
-    ''' <summary>
-    ''' Fills tv with the folders, each node's Tag its folder's index, and selects the folder shown
-    ''' before, or the first.
-    ''' </summary>
+    ' Fills tv with the folders, each node's Tag its folder's index, and selects the folder shown
+    ' before, or the first.
     Public Sub FillFolder(ByVal tv As TreeView)
         Dim dicNode As New Dictionary(Of String, TreeNode)
         tv.Nodes.Clear()
@@ -183,10 +173,8 @@ Public Class EditDatabase
         End If
     End Sub
 
-    ''' <summary>
-    ''' Shows the folder of objNode in liv: its fields as the columns, each column's Tag the field's
-    ''' type, and its records as the items.
-    ''' </summary>
+    ' Shows the folder of objNode in liv: its fields as the columns, each column's Tag the field's
+    ' type, and its records as the items.
     Public Sub FillRecord(ByVal objNode As TreeNode, ByVal liv As ListView)
         objTreeNode = objNode
         liv.ListViewItemSorter = Nothing
@@ -201,9 +189,7 @@ Public Class EditDatabase
         End With
     End Sub
 
-    ''' <summary>
-    ''' Writes the database file when it has changed.
-    ''' </summary>
+    ' Writes the database file when it has changed.
     Public Sub Save()
         If Not isChanged Then Return
         Dim arrLine As New List(Of String)

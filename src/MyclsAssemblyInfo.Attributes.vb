@@ -1,10 +1,8 @@
 Imports System.Reflection
 
 Partial Public Class MyclsAssemblyInfo
-    ''' <summary>
-    ''' The positions that the properties read: 1 Title, 2 Description, 3 Company, 4 Copyright,
-    ''' 5 Product, 7 BuyNowLink.
-    ''' </summary>
+    ' The positions that the properties read: 1 Title, 2 Description, 3 Company, 4 Copyright,
+    ' 5 Product, 7 BuyNowLink.
     Private Shared ReadOnly arrAttributeType() As Type = {Nothing, GetType(AssemblyTitleAttribute), _
         GetType(AssemblyDescriptionAttribute), GetType(AssemblyCompanyAttribute), _
         GetType(AssemblyCopyrightAttribute), GetType(AssemblyProductAttribute), Nothing, GetType(BuyNowLinkAttribute)}
@@ -13,9 +11,7 @@ Partial Public Class MyclsAssemblyInfo
         Me.myType = objType
     End Sub
 
-    ''' <summary>
-    ''' The assembly's attributes, each at the position of its type in arrAttributeType.
-    ''' </summary>
+    ' The assembly's attributes, each at the position of its type in arrAttributeType.
     Public Function GetCustomAttributes(ByVal inherit As Boolean) As Object()
         Dim arrResult(arrAttributeType.Length - 1) As Object
         For Each objAttribute As Object In Me.myType.Assembly.GetCustomAttributes(inherit)

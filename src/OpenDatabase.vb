@@ -2,10 +2,8 @@ Public Class OpenDatabase
 
     Private arrDatabaseFile() As DatabaseFile
 
-    ''' <summary>
-    ''' Reads the first line of every database file in DatabaseDirectory: name, password and
-    ''' description, joined by strSplit.
-    ''' </summary>
+    ' Reads the first line of every database file in DatabaseDirectory: name, password and
+    ' description, joined by strSplit.
     Public Sub New()
         Dim arrFileName() As String = IO.Directory.GetFiles(DatabaseDirectory, "*" & DatabaseExtension)
         Array.Sort(arrFileName)
@@ -47,9 +45,7 @@ Public Class OpenDatabase
         End Get
     End Property
 
-    ''' <summary>
-    ''' The position of the database of that name, or -1.
-    ''' </summary>
+    ' The position of the database of that name, or -1.
     Public Function FindPos(ByVal DatabaseName As String) As Integer
         Return Array.FindIndex(arrDatabaseFile, Function(f) f.DatabaseName = DatabaseName)
     End Function

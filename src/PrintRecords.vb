@@ -68,10 +68,8 @@ Public Class PrintRecords
         mRecordIndex = 0
     End Sub
 
-    ''' <summary>
-    ''' Draws the folder's name, then as many records, each value with its field name, as the page
-    ''' holds, and the page number at the foot if asked.
-    ''' </summary>
+    ' Draws the folder's name, then as many records, each value with its field name, as the page
+    ' holds, and the page number at the foot if asked.
     Private Sub pdoc_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles pdoc.PrintPage
         Dim objFont As New Font(FontFamily.GenericSansSerif, 10)
         ' Drawn in points; MarginBounds is in hundredths of an inch.

@@ -36,27 +36,21 @@ Public Class ValidPWDAndName
         mTimer.Interval = 4000
     End Sub
 
-    ''' <summary>
-    ''' A database's name must not be empty, nor another database's name already.
-    ''' </summary>
+    ' A database's name must not be empty, nor another database's name already.
     Public Function IsValidName(ByVal txtName As TextBox) As Boolean
         If txtName.Text.Trim = "" Then Return ShowMessage(txtName, "Please enter a name.")
         If New OpenDatabase().FindPos(txtName.Text) <> -1 Then Return ShowMessage(txtName, "A database of this name exists already.")
         Return True
     End Function
 
-    ''' <summary>
-    ''' The password must not be empty, and typed the same twice.
-    ''' </summary>
+    ' The password must not be empty, and typed the same twice.
     Public Function IsValidPWD() As Boolean
         If mTxtPWD1.Text = "" Then Return ShowMessage(mTxtPWD1, "Please enter a password.")
         If mTxtPWD1.Text <> mTxtPWD2.Text Then Return ShowMessage(mTxtPWD2, "The two passwords differ.")
         Return True
     End Function
 
-    ''' <summary>
-    ''' Shows strMessage at ctl for a while, and gives False.
-    ''' </summary>
+    ' Shows strMessage at ctl for a while, and gives False.
     Public Function ShowMessage(ByVal ctl As Control, ByVal strMessage As String) As Boolean
         objEditBalloon.Show(ctl, strMessage)
         mTimer.Start()

@@ -18,9 +18,7 @@ Partial Class frmAbout
         Timer1.Start()
     End Sub
 
-    ''' <summary>
-    ''' Fades the form out, then closes it.
-    ''' </summary>
+    ' Fades the form out, then closes it.
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
         If Not blnFadeout Then Return
         Me.Opacity -= 0.1

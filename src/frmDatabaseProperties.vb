@@ -13,9 +13,7 @@ Partial Class frmDatabaseProperties
         grpPWD.Enabled = chkChangePWD.Checked
     End Sub
 
-    ''' <summary>
-    ''' Saves the name and description, and the new password once the old one is given.
-    ''' </summary>
+    ' Saves the name and description, and the new password once the old one is given.
     Private Sub btnOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnOK.Click
         Dim objValid As New ValidPWDAndName(txtPWD1, txtPWD2)
         With objFrmMain.CurrentDatabase

@@ -11,17 +11,13 @@ Partial Class frmExpToFile
         rbSelRecord.Enabled = objFrmMain.livRecord.SelectedItems.Count > 0
     End Sub
 
-    ''' <summary>
-    ''' A password is offered for Excel only.
-    ''' </summary>
+    ' A password is offered for Excel only.
     Private Sub rbExcel_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles rbExcel.CheckedChanged, chkPWD.CheckedChanged
         chkPWD.Enabled = rbExcel.Checked
         grpPWD.Enabled = rbExcel.Checked AndAlso chkPWD.Checked
     End Sub
 
-    ''' <summary>
-    ''' Writes a row of field names, then a row per record, as CSV or as an Excel workbook.
-    ''' </summary>
+    ' Writes a row of field names, then a row per record, as CSV or as an Excel workbook.
     Private Sub btnOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnOK.Click
         Dim objValid As New ValidPWDAndName(txtPWD1, txtPWD2)
         If txtFileName.Text.Trim = "" Then

@@ -4,14 +4,10 @@ Partial Class frmField
     ''' </summary>
     Public Shared objFrmNew As frmNew
     Public Shared objFrmNewFolder As frmNewFolder
-    ''' <summary>
-    ''' The field to change, or Nothing for a new one.
-    ''' </summary>
+    ' The field to change, or Nothing for a new one.
     Private objItem As ListViewItem
 
-    ''' <summary>
-    ''' The list of fields of the form that opened frmField.
-    ''' </summary>
+    ' The list of fields of the form that opened frmField.
     Private Shared ReadOnly Property FieldList() As ListView
         Get
             If objFrmNew IsNot Nothing Then Return objFrmNew.VisibleLIV
@@ -19,9 +15,7 @@ Partial Class frmField
         End Get
     End Property
 
-    ''' <summary>
-    ''' Runs a field button of the opener on FieldList: 0 add, 1 edit, 2 delete, 3 up, 4 down.
-    ''' </summary>
+    ' Runs a field button of the opener on FieldList: 0 add, 1 edit, 2 delete, 3 up, 4 down.
     Friend Shared Sub EditFieldList(ByVal iCommand As Integer)
         Dim liv As ListView = FieldList
         Dim objSelected As ListViewItem = liv.SelectedItems.Cast(Of ListViewItem).FirstOrDefault

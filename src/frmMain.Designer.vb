@@ -46,8 +46,6 @@ Partial Public Class frmMain
     Friend WithEvents mnuNew As System.Windows.Forms.MenuItem
     Friend WithEvents mnuOpen As System.Windows.Forms.MenuItem
     Friend WithEvents mnuProperties As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuBackup As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuRestore As System.Windows.Forms.MenuItem
     Friend WithEvents mnuExit As System.Windows.Forms.MenuItem
     Friend WithEvents mnuNewFolder As System.Windows.Forms.MenuItem
     Friend WithEvents mnuNewRecord As System.Windows.Forms.MenuItem
@@ -60,8 +58,6 @@ Partial Public Class frmMain
         Me.mnuNew = New MenuItem("&New database...")
         Me.mnuOpen = New MenuItem("&Open...")
         Me.mnuProperties = New MenuItem("P&roperties...")
-        Me.mnuBackup = New MenuItem("&Backup...")
-        Me.mnuRestore = New MenuItem("R&estore...")
         Me.mnuExit = New MenuItem("E&xit")
         Me.mnuNewFolder = New MenuItem("New &folder...")
         Me.mnuNewRecord = New MenuItem("New &record...")
@@ -70,7 +66,7 @@ Partial Public Class frmMain
         Me.mnuPWDGenerator = New MenuItem("&Password generator...")
         Me.mnuAbout = New MenuItem("&About...")
         Me.MainMenu1 = New MainMenu(New MenuItem() { _
-            New MenuItem("&Database", New MenuItem() {Me.mnuNew, Me.mnuOpen, Me.mnuProperties, Me.mnuBackup, Me.mnuRestore, Me.mnuExit}), _
+            New MenuItem("&Database", New MenuItem() {Me.mnuNew, Me.mnuOpen, Me.mnuProperties, Me.mnuExit}), _
             New MenuItem("&Records", New MenuItem() {Me.mnuNewFolder, Me.mnuNewRecord, Me.mnuPrint, Me.mnuExport}), _
             New MenuItem("&Tools", New MenuItem() {Me.mnuPWDGenerator}), _
             New MenuItem("&Help", New MenuItem() {Me.mnuAbout})})

@@ -51,9 +51,7 @@ Partial Public Class frmMain
         End Set
     End Property
 
-    ''' <summary>
-    ''' The open database, or Nothing.
-    ''' </summary>
+    ' The open database, or Nothing.
     Friend ReadOnly Property CurrentDatabase() As EditDatabase
         Get
             If currTVDIndex < 0 Then Return Nothing
@@ -78,9 +76,7 @@ Partial Public Class frmMain
 
 #Region "Database"
 
-    ''' <summary>
-    ''' Lists the databases of DatabaseDirectory in tvDatabase; the open one stays open.
-    ''' </summary>
+    ' Lists the databases of DatabaseDirectory in tvDatabase; the open one stays open.
     Friend Sub ListDatabases()
         Dim objOpen As EditDatabase = CurrentDatabase
         objOpenDatabase = New OpenDatabase
@@ -104,9 +100,7 @@ Partial Public Class frmMain
         strOriginalPW = objOpenDatabase.DatabasePW(e.Node.Text)
     End Sub
 
-    ''' <summary>
-    ''' Opens the selected database once frmPWD has its password.
-    ''' </summary>
+    ' Opens the selected database once frmPWD has its password.
     Private Sub mnuOpen_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuOpen.Click, lkOpen.LinkClicked, lkOpenDatabase.LinkClicked, tvDatabase.DoubleClick
         If tvDatabase.SelectedNode Is Nothing Then Return
         frmPWD.objFrmMain = Me
@@ -118,9 +112,7 @@ Partial Public Class frmMain
         CurrentDatabase.FillFolder(tvFolder)
     End Sub
 
-    ''' <summary>
-    ''' Saves the open database, if it has changed, and closes it.
-    ''' </summary>
+    ' Saves the open database, if it has changed, and closes it.
     Friend Sub CloseDatabase()
         If CurrentDatabase Is Nothing Then Return
         CurrentDatabase.Save()
@@ -152,7 +144,7 @@ Partial Public Class frmMain
         isExitChangeDatabasePW = 0
     End Sub
 
-    Private Sub lkBackup_LinkClicked(ByVal sender As Object, ByVal e As EventArgs) Handles lkBackup.LinkClicked, mnuBackup.Click
+    Private Sub lkBackup_LinkClicked(ByVal sender As Object, ByVal e As EventArgs) Handles lkBackup.LinkClicked
         If tvDatabase.SelectedNode Is Nothing Then Return
         Dim dlg As New SaveFileDialog
         dlg.Filter = "Database (*" & DatabaseExtension & ")|*" & DatabaseExtension
@@ -160,23 +152,19 @@ Partial Public Class frmMain
         If dlg.ShowDialog(Me) = DialogResult.OK Then BackupDatabase(dlg.FileName)
     End Sub
 
-    ''' <summary>
-    ''' Copies the selected database's file to strFileName.
-    ''' </summary>
+    ' Copies the selected database's file to strFileName.
     Friend Sub BackupDatabase(ByVal strFileName As String)
         If CurrentDatabase IsNot Nothing Then CurrentDatabase.Save()
         IO.File.Copy(objOpenDatabase(tvDatabase.SelectedNode.Text), strFileName, True)
     End Sub
 
-    Private Sub lkRestore_LinkClicked(ByVal sender As Object, ByVal e As EventArgs) Handles lkRestore.LinkClicked, lkRestore1.LinkClicked, mnuRestore.Click
+    Private Sub lkRestore_LinkClicked(ByVal sender As Object, ByVal e As EventArgs) Handles lkRestore.LinkClicked, lkRestore1.LinkClicked
         Dim dlg As New OpenFileDialog
         dlg.Filter = "Database (*" & DatabaseExtension & ")|*" & DatabaseExtension
         If dlg.ShowDialog(Me) = DialogResult.OK Then RestoreDatabase(dlg.FileName)
     End Sub
 
-    ''' <summary>
-    ''' Copies the database file strFileName into DatabaseDirectory, over one of the same name.
-    ''' </summary>
+    ' Copies the database file strFileName into DatabaseDirectory, over one of the same name.
     Friend Sub RestoreDatabase(ByVal strFileName As String)
         CloseDatabase()
         IO.File.Copy(strFileName, IO.Path.Combine(DatabaseDirectory, IO.Path.GetFileNameWithoutExtension(strFileName) & DatabaseExtension), True)
@@ -194,9 +182,7 @@ Partial Public Class frmMain
         frm.ShowDialog(Me)
     End Sub
 
-    ''' <summary>
-    ''' Opens frmRecord for a new record, or, on a double click, for the record clicked.
-    ''' </summary>
+    ' Opens frmRecord for a new record, or, on a double click, for the record clicked.
     Private Sub mnuNewRecord_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuNewRecord.Click, livRecord.DoubleClick
         If CurrentDatabase Is Nothing OrElse tvFolder.Nodes.Count = 0 Then Return
         frmRecord.objFrmMain = Me
@@ -205,10 +191,8 @@ Partial Public Class frmMain
         If frm.ShowDialog(Me) = DialogResult.OK Then CurrentDatabase.FillRecord(tvFolder.SelectedNode, livRecord)
     End Sub
 
-    ''' <summary>
-    ''' Sorts by the column clicked, as its field's type: ascending, and descending on the next
-    ''' click of the same column.
-    ''' </summary>
+    ' Sorts by the column clicked, as its field's type: ascending, and descending on the next
+    ' click of the same column.
     Private Sub livRecord_ColumnClick(ByVal sender As Object, ByVal e As ColumnClickEventArgs) Handles livRecord.ColumnClick
         Dim objSorter As clsListViewItemSorter = TryCast(livRecord.ListViewItemSorter, clsListViewItemSorter)
         If objSorter Is Nothing OrElse objSorter.Column <> e.Column Then
@@ -225,17 +209,13 @@ Partial Public Class frmMain
         livRecord.Sort()
     End Sub
 
-    ''' <summary>
-    ''' The values of the selected folder's records, or of the selected ones.
-    ''' </summary>
+    ' The values of the selected folder's records, or of the selected ones.
     Friend Function GetRecords(ByVal blnSelected As Boolean) As String()()
         Dim objItems As IEnumerable = If(blnSelected, CType(livRecord.SelectedItems, IEnumerable), livRecord.Items)
         Return objItems.Cast(Of ListViewItem).Select(Function(o) o.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text).ToArray).ToArray
     End Function
 
-    ''' <summary>
-    ''' The field names of the selected folder.
-    ''' </summary>
+    ' The field names of the selected folder.
     Friend Function GetRecordTitle() As String()
         Return livRecord.Columns.Cast(Of ColumnHeader).Select(Function(c) c.Text).ToArray
     End Function

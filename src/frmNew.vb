@@ -34,9 +34,7 @@ Public Class frmNew
         Me.Close()
     End Sub
 
-    ''' <summary>
-    ''' Writes the new database once its name and password are valid, and lists it.
-    ''' </summary>
+    ' Writes the new database once its name and password are valid, and lists it.
     Private Sub AdvancedWizard1_Finish(ByVal sender As Object, ByVal e As EventArgs) Handles AdvancedWizard1.Finish
         Dim objValid As New ValidPWDAndName(txtPWD1, txtPWD2)
         AdvancedWizard1.PageIndex = 0

@@ -20,9 +20,7 @@ Public Class frmNewFolder
         frmField.EditFieldList(Array.IndexOf(New Object() {btnFieldAdd, btnFieldEdit, btnFieldDel, btnFieldUp, btnFieldDown}, sender))
     End Sub
 
-    ''' <summary>
-    ''' Adds the folder, at the root or under the selected folder, to the open database and saves it.
-    ''' </summary>
+    ' Adds the folder, at the root or under the selected folder, to the open database and saves it.
     Private Sub btnOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnOK.Click
         If txtFolderName.Text.Trim = "" Then
             Call New ValidPWDAndName().ShowMessage(txtFolderName, "Please enter a folder name.")

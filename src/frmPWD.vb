@@ -4,9 +4,7 @@ Public Class frmPWD
     ''' </summary>
     Public Shared objFrmMain As frmMain
 
-    ''' <summary>
-    ''' The chosen database's password opens it; a wrong one shows lblTip for a while.
-    ''' </summary>
+    ' The chosen database's password opens it; a wrong one shows lblTip for a while.
     Private Sub btnOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnOK.Click
         If txtPWD.Text = objFrmMain.GetDatabasePW Then
             Me.DialogResult = DialogResult.OK

@@ -11,9 +11,7 @@ Public Class frmPrint
         rbSelRecord.Enabled = objFrmMain.livRecord.SelectedItems.Count > 0
     End Sub
 
-    ''' <summary>
-    ''' Hands the records of the current folder, or the selected ones, to objPrintRecords.
-    ''' </summary>
+    ' Hands the records of the current folder, or the selected ones, to objPrintRecords.
     Private Sub FillPrintRecords()
         objPrintRecords.GetFolderName = objFrmMain.tvFolder.SelectedNode.Text
         objPrintRecords.GetRecords = objFrmMain.GetRecords(rbSelRecord.Checked)

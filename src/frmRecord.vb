@@ -3,9 +3,7 @@ Public Class frmRecord
     ''' Shared, so every frmRecord instance uses one main-form reference.
     ''' </summary>
     Public Shared objFrmMain As frmMain
-    ''' <summary>
-    ''' The record to change, or Nothing for a new one.
-    ''' </summary>
+    ' The record to change, or Nothing for a new one.
     Friend objItem As ListViewItem
 
     Private Sub frmRecord_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
@@ -14,9 +12,7 @@ Public Class frmRecord
         imgCboRecord.Enabled = objItem Is Nothing
     End Sub
 
-    ''' <summary>
-    ''' Shows a labelled text box for each field of the folder, with the record's values.
-    ''' </summary>
+    ' Shows a labelled text box for each field of the folder, with the record's values.
     Private Sub imgCboRecord_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles imgCboRecord.SelectedIndexChanged
         Dim arrFieldName() As String = objFrmMain.CurrentDatabase.FieldNames(imgCboRecord.SelectedIndex)
         Panel1.Controls.Clear()

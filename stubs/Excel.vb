@@ -7,10 +7,8 @@ Namespace Excel
     <ComVisible(True), ProgId("Excel.Application")>
     Public Class Application
         Public ReadOnly Workbooks As New Workbooks
-        Public Property Cells(ByVal Row As Integer, ByVal Column As Integer) As Object
-            Get
-                Return ActiveWorkbook.Cells(New Point(Column, Row))
-            End Get
+
+        Public WriteOnly Property Cells(ByVal Row As Integer, ByVal Column As Integer) As Object
             Set(ByVal Value As Object)
                 ActiveWorkbook.Cells(New Point(Column, Row)) = Value
             End Set
@@ -18,7 +16,7 @@ Namespace Excel
 
         Public ReadOnly Property ActiveWorkbook() As Workbook
             Get
-                Return Workbooks.Item(Workbooks.Count - 1)
+                Return Workbooks.Last
             End Get
         End Property
 
@@ -30,10 +28,9 @@ Namespace Excel
     Public Class Workbooks
         Inherits List(Of Workbook)
 
-        Public Overloads Function Add() As Workbook
+        Public Overloads Sub Add()
             MyBase.Add(New Workbook)
-            Return Item(Count - 1)
-        End Function
+        End Sub
     End Class
 
     Public Class Workbook
@@ -42,17 +39,11 @@ Namespace Excel
         Public Sub SaveAs(ByVal Filename As String, Optional ByVal Password As String = "")
             Dim lines As New List(Of String)
             If Password <> "" Then lines.Add("Password" & vbTab & Password)
-            Dim rows As Integer = 0, cols As Integer = 0
-            For Each p As Point In Cells.Keys
-                rows = Math.Max(rows, p.Y)
-                cols = Math.Max(cols, p.X)
-            Next
-            For r As Integer = 1 To rows
-                Dim values(cols - 1) As String
+            Dim cols As Integer = Cells.Keys.Max(Function(p) p.X)
+            For r As Integer = 1 To Cells.Keys.Max(Function(p) p.Y)
+                Dim values(cols - 1) As Object
                 For c As Integer = 1 To cols
-                    Dim value As Object = Nothing
-                    Cells.TryGetValue(New Point(c, r), value)
-                    values(c - 1) = Convert.ToString(value)
+                    Cells.TryGetValue(New Point(c, r), values(c - 1))
                 Next
                 lines.Add(String.Join(vbTab, values))
             Next

@@ -24,19 +24,20 @@ Public Class DatabaseTests
     <Fact>
     Public Sub WizardWritesADatabaseOnlyWithThePasswordTypedTwiceAlike()
         For Each strPWD2 As String In {"other", "pw"}
-            WhenShown(Of frmNew)(Sub(f)
-                                     f.txtDatabaseName.Text = "Work"
-                                     f.txtPWD1.Text = "pw"
-                                     f.txtPWD2.Text = strPWD2
-                                     f.chkSoftware.Checked = True
-                                     f.chkCustomizeFolder.Checked = True
-                                     f.txtCusFolderName.Text = "Sites"
-                                     f.AdvancedWizard1.PageIndex = 2
-                                     AddField(f.btnFieldAdd, "Site", "Text")
-                                     AddField(f.btnFieldAdd, "Visits", "Numeric")
-                                     f.AdvancedWizard1.btnFinish.PerformClick()
-                                     If f.DialogResult = DialogResult.None Then f.AdvancedWizard1.btnCancel.PerformClick()
-                                 End Sub)
+            WhenShown(Of frmNew)(
+                Sub(f)
+                    f.txtDatabaseName.Text = "Work"
+                    f.txtPWD1.Text = "pw"
+                    f.txtPWD2.Text = strPWD2
+                    f.chkSoftware.Checked = True
+                    f.chkCustomizeFolder.Checked = True
+                    f.txtCusFolderName.Text = "Sites"
+                    f.AdvancedWizard1.PageIndex = 2
+                    AddField(f.btnFieldAdd, "Site", "Text")
+                    AddField(f.btnFieldAdd, "Visits", "Numeric")
+                    f.AdvancedWizard1.btnFinish.PerformClick()
+                    If f.DialogResult = DialogResult.None Then f.AdvancedWizard1.btnCancel.PerformClick()
+                End Sub)
             frm.mnuNew.PerformClick()
             Assert.Equal(If(strPWD2 = "pw", 1, 0), frm.tvDatabase.Nodes.Count)
         Next
@@ -51,12 +52,13 @@ Public Class DatabaseTests
         MakeDatabase("Home", "pw")
         frm.ListDatabases()
         OpenDatabase("Home", "pw")
-        WhenShown(Of frmNewFolder)(Sub(f)
-                                       f.txtFolderName.Text = "Banks"
-                                       AddField(f.btnFieldAdd, "Bank", "Text")
-                                       AddField(f.btnFieldAdd, "Opened", "Date")
-                                       f.btnOK.PerformClick()
-                                   End Sub)
+        WhenShown(Of frmNewFolder)(
+            Sub(f)
+                f.txtFolderName.Text = "Banks"
+                AddField(f.btnFieldAdd, "Bank", "Text")
+                AddField(f.btnFieldAdd, "Opened", "Date")
+                f.btnOK.PerformClick()
+            End Sub)
         frm.mnuNewFolder.PerformClick()
         For Each strBank As String In {"First", "Second"}
             EnterRecord({strBank, "1 Jan 2020"})
@@ -79,15 +81,16 @@ Public Class DatabaseTests
         frm.ListDatabases()
         For Each strOld As String In {"x", "a"}
             OpenDatabase("Home", "a")
-            WhenShown(Of frmDatabaseProperties)(Sub(f)
-                                                    f.txtDatabaseName.Text = "House"
-                                                    f.chkChangePWD.Checked = True
-                                                    f.txtOldPWD.Text = strOld
-                                                    f.txtPWD1.Text = "b"
-                                                    f.txtPWD2.Text = "b"
-                                                    f.btnOK.PerformClick()
-                                                    If f.DialogResult = DialogResult.None Then f.btnCancel.PerformClick()
-                                                End Sub)
+            WhenShown(Of frmDatabaseProperties)(
+                Sub(f)
+                    f.txtDatabaseName.Text = "House"
+                    f.chkChangePWD.Checked = True
+                    f.txtOldPWD.Text = strOld
+                    f.txtPWD1.Text = "b"
+                    f.txtPWD2.Text = "b"
+                    f.btnOK.PerformClick()
+                    If f.DialogResult = DialogResult.None Then f.btnCancel.PerformClick()
+                End Sub)
             frm.mnuProperties.PerformClick()
         Next
         Assert.Equal({"House"}, Names(frm.tvDatabase.Nodes))
@@ -99,21 +102,23 @@ Public Class DatabaseTests
     End Sub
 
     Private Shared Sub AddField(ByVal btnFieldAdd As Button, ByVal strName As String, ByVal strType As String)
-        WhenShown(Of frmField)(Sub(f)
-                                   f.txtFieldName.Text = strName
-                                   f.cboFieldType.Text = strType
-                                   f.btnOK.PerformClick()
-                               End Sub)
+        WhenShown(Of frmField)(
+            Sub(f)
+                f.txtFieldName.Text = strName
+                f.cboFieldType.Text = strType
+                f.btnOK.PerformClick()
+            End Sub)
         btnFieldAdd.PerformClick()
     End Sub
 
     Private Shared Sub EnterRecord(ByVal arrValue() As String)
-        WhenShown(Of frmRecord)(Sub(f)
-                                    Dim arrBox() As TextBox = f.Panel1.Controls.OfType(Of TextBox).ToArray
-                                    For i As Integer = 0 To arrValue.Length - 1
-                                        arrBox(i).Text = arrValue(i)
-                                    Next
-                                    f.btnOK.PerformClick()
-                                End Sub)
+        WhenShown(Of frmRecord)(
+            Sub(f)
+                Dim arrBox() As TextBox = f.Panel1.Controls.OfType(Of TextBox).ToArray
+                For i As Integer = 0 To arrValue.Length - 1
+                    arrBox(i).Text = arrValue(i)
+                Next
+                f.btnOK.PerformClick()
+            End Sub)
     End Sub
 End Class

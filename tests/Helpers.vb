@@ -1,8 +1,6 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-''' <summary>
-''' Each test works in a database folder of its own, with the main window open.
-''' </summary>
+' Each test works in a database folder of its own, with the main window open.
 Public MustInherit Class MainWindowTest
     Implements IDisposable
 
@@ -21,23 +19,19 @@ Public MustInherit Class MainWindowTest
         Directory.Delete(DatabaseDirectory, True)
     End Sub
 
-    ''' <summary>
-    ''' Runs act on the form of type T once a modal loop shows it.
-    ''' </summary>
+    ' Runs act on the form of type T once a modal loop shows it.
     Protected Shared Sub WhenShown(Of T As Form)(ByVal act As Action(Of T))
         Dim tmr As New Timer With {.Interval = 20}
         AddHandler tmr.Tick, Sub()
-                                 Dim f As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
-                                 If f Is Nothing Then Return
-                                 tmr.Stop()
-                                 act(f)
-                             End Sub
+            Dim f As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
+            If f Is Nothing Then Return
+            tmr.Stop()
+            act(f)
+        End Sub
         tmr.Start()
     End Sub
 
-    ''' <summary>
-    ''' Writes a database file as README describes it.
-    ''' </summary>
+    ' Writes a database file as README describes it.
     Protected Shared Function MakeDatabase(ByVal strName As String, ByVal strPWD As String, ByVal ParamArray arrLine() As String) As String
         Dim strFile As String = Path.Combine(DatabaseDirectory, strName & ".psd")
         File.WriteAllLines(strFile, {Join({strName, strPWD, "about " & strName}, strSplit)}.Concat(arrLine.Select(Function(l) l.Replace("|", strSplit))))
@@ -48,20 +42,19 @@ Public MustInherit Class MainWindowTest
         Return objItems.Cast(Of Object).Select(Function(o) CStr(CallByName(o, "Text", CallType.Get))).ToArray
     End Function
 
-    ''' <summary>
-    ''' Raises an event of ctl as a user's action would, through its protected On method.
-    ''' </summary>
+    ' Raises an event of ctl as a user's action would, through its protected On method.
     Protected Shared Sub Raise(ByVal ctl As Control, ByVal strMethod As String, ByVal e As EventArgs)
         ctl.GetType.GetMethod(strMethod, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {e})
     End Sub
 
     Protected Sub OpenDatabase(ByVal strName As String, ByVal strPWD As String)
         frm.tvDatabase.SelectedNode = frm.tvDatabase.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = strName)
-        WhenShown(Of frmPWD)(Sub(f)
-                                 f.txtPWD.Text = strPWD
-                                 f.btnOK.PerformClick()
-                                 If f.DialogResult <> DialogResult.OK Then f.btnCancel.PerformClick()
-                             End Sub)
+        WhenShown(Of frmPWD)(
+            Sub(f)
+                f.txtPWD.Text = strPWD
+                f.btnOK.PerformClick()
+                If f.DialogResult <> DialogResult.OK Then f.btnCancel.PerformClick()
+            End Sub)
         frm.mnuOpen.PerformClick()
     End Sub
 End Class

@@ -29,22 +29,23 @@ Public Class ToolTests
 
     <Fact>
     Public Sub GeneratorMakesPasswordsOfTheChosenSetsAndCopiesOne()
-        WhenShown(Of frmPWDGenerator)(Sub(f)
-                                          f.chkUCAZ.Checked = False
-                                          f.chkLCAZ.Checked = False
-                                          f.chkSymbols.Checked = False
-                                          f.numLen.Value = 12
-                                          f.nudCount.Value = 3
-                                          f.cmdGenerate.PerformClick()
-                                          Assert.All(Names(f.tvPWD.Nodes), Sub(p) Assert.Matches("^[0-9]{12}$", p))
-                                          Assert.Equal(3, f.tvPWD.Nodes.Count)
-                                          f.cmCopy.PerformClick()
-                                          Assert.Equal(f.tvPWD.SelectedNode.Text & " ", Clipboard.GetText)
-                                          f.chk09.Checked = False
-                                          f.cmdGenerate.PerformClick()
-                                          Assert.Equal(3, f.tvPWD.Nodes.Count)
-                                          f.cmdExit.PerformClick()
-                                      End Sub)
+        WhenShown(Of frmPWDGenerator)(
+            Sub(f)
+                f.chkUCAZ.Checked = False
+                f.chkLCAZ.Checked = False
+                f.chkSymbols.Checked = False
+                f.numLen.Value = 12
+                f.nudCount.Value = 3
+                f.cmdGenerate.PerformClick()
+                Assert.All(Names(f.tvPWD.Nodes), Sub(p) Assert.Matches("^[0-9]{12}$", p))
+                Assert.Equal(3, f.tvPWD.Nodes.Count)
+                f.cmCopy.PerformClick()
+                Assert.Equal(f.tvPWD.SelectedNode.Text & " ", Clipboard.GetText)
+                f.chk09.Checked = False
+                f.cmdGenerate.PerformClick()
+                Assert.Equal(3, f.tvPWD.Nodes.Count)
+                f.cmdExit.PerformClick()
+            End Sub)
         frm.mnuPWDGenerator.PerformClick()
     End Sub
 
@@ -56,15 +57,16 @@ Public Class ToolTests
         frm.livRecord.Items(1).Selected = True
         Dim strFile As String = Path.Combine(DatabaseDirectory, "out")
         For Each blnExcel As Boolean In {False, True}
-            WhenShown(Of frmExpToFile)(Sub(f)
-                                           f.txtFileName.Text = strFile & blnExcel
-                                           f.rbExcel.Checked = blnExcel
-                                           f.rbSelRecord.Checked = blnExcel
-                                           f.chkPWD.Checked = blnExcel
-                                           f.txtPWD1.Text = "x"
-                                           f.txtPWD2.Text = "x"
-                                           f.btnOK.PerformClick()
-                                       End Sub)
+            WhenShown(Of frmExpToFile)(
+                Sub(f)
+                    f.txtFileName.Text = strFile & blnExcel
+                    f.rbExcel.Checked = blnExcel
+                    f.rbSelRecord.Checked = blnExcel
+                    f.chkPWD.Checked = blnExcel
+                    f.txtPWD1.Text = "x"
+                    f.txtPWD2.Text = "x"
+                    f.btnOK.PerformClick()
+                End Sub)
             frm.mnuExport.PerformClick()
         Next
         Assert.Equal({"""Account"",""Since"",""PIN""", """a,1"",""1 Jan 2020"",""1""", """b"",""2 Jan 2020"",""2""", """c"",""3 Jan 2020"",""3"""}, File.ReadAllLines(strFile & False))
@@ -89,11 +91,12 @@ Public Class ToolTests
     <Fact>
     Public Sub AboutShowsTheAssemblysAttributes()
         Assert.Equal("http://localhost/buynow", ainfo.BuyNowLink)
-        WhenShown(Of frmAbout)(Sub(f)
-                                   Assert.Equal({"PasswordStorage", "Version 1.0.0.0", "Copyright (c) 2026 PasswordStorage developers", "PasswordStorage developers", "Not registered"}, {f.Label1.Text, f.lblVersion.Text, f.Label2.Text, f.lblCompany.Text, f.lblRegister.Text})
-                                   Assert.StartsWith("Keeps passwords", f.lblDescription.Text)
-                                   f.btnOK.PerformClick()
-                               End Sub)
+        WhenShown(Of frmAbout)(
+            Sub(f)
+                Assert.Equal({"PasswordStorage", "Version 1.0.0.0", "Copyright (c) 2026 PasswordStorage developers", "PasswordStorage developers", "Not registered"}, {f.Label1.Text, f.lblVersion.Text, f.Label2.Text, f.lblCompany.Text, f.lblRegister.Text})
+                Assert.StartsWith("Keeps passwords", f.lblDescription.Text)
+                f.btnOK.PerformClick()
+            End Sub)
         frm.mnuAbout.PerformClick()
     End Sub
 End Class
