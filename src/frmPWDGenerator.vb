@@ -237,8 +237,7 @@ Public Class frmPWDGenerator
 
     Private Sub cmCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmCopy.Click
         If Not tvPWD.SelectedNode Is Nothing Then
-            ' The copied text is the password followed by one space.
-            Clipboard.SetDataObject(tvPWD.SelectedNode.Text & " ")
+            Clipboard.SetDataObject(tvPWD.SelectedNode.Text)
         End If
     End Sub
 

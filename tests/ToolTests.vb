@@ -40,7 +40,7 @@ Public Class ToolTests
                 Assert.All(Names(f.tvPWD.Nodes), Sub(p) Assert.Matches("^[0-9]{12}$", p))
                 Assert.Equal(3, f.tvPWD.Nodes.Count)
                 f.cmCopy.PerformClick()
-                Assert.Equal(f.tvPWD.SelectedNode.Text & " ", Clipboard.GetText)
+                Assert.Equal(f.tvPWD.SelectedNode.Text, Clipboard.GetText)
                 f.chk09.Checked = False
                 f.cmdGenerate.PerformClick()
                 Assert.Equal(3, f.tvPWD.Nodes.Count)
