@@ -18,7 +18,7 @@ Public Class EditDatabase
         Public LVItem() As ListViewItem
     End Structure
     'Class Local Variables
-    Private arrFiled() As Field
+    Private arrField() As Field
     ''' <summary>
     ''' Copying this structure shares its arrays, so changing a DatabaseDescription element through
     ''' a copy also changes it here.
@@ -64,7 +64,7 @@ Public Class EditDatabase
     ' line "R" after it a record of that folder. The values are joined by strSplit.
     Public Sub New(ByVal strFileName As String)
         FileName = strFileName
-        arrFiled = New Field() {}
+        arrField = New Field() {}
         If Not IO.File.Exists(strFileName) Then Return
         Dim arrLine() As String = IO.File.ReadAllLines(strFileName)
         Dim arrValue() As String = Split(arrLine(0), strSplit)
@@ -76,7 +76,7 @@ Public Class EditDatabase
             If arrValue(0) = "F" Then
                 AddFolder(arrValue)
             Else
-                AddRecord(arrFiled.Length - 1, arrValue.Skip(1).ToArray)
+                AddRecord(arrField.Length - 1, arrValue.Skip(1).ToArray)
             End If
         Next
         isChanged = False
@@ -120,25 +120,25 @@ Public Class EditDatabase
             objField.FieldName(i) = arrValue(3 + 2 * i)
             objField.FieldType(i) = CByte(arrValue(4 + 2 * i))
         Next
-        ReDim Preserve arrFiled(arrFiled.Length)
-        arrFiled(arrFiled.Length - 1) = objField
+        ReDim Preserve arrField(arrField.Length)
+        arrField(arrField.Length - 1) = objField
     End Sub
 
     Public ReadOnly Property FolderNames() As String()
         Get
-            Return arrFiled.Select(Function(f) f.LocationName(0)).ToArray
+            Return arrField.Select(Function(f) f.LocationName(0)).ToArray
         End Get
     End Property
 
     Public ReadOnly Property FieldNames(ByVal iFolder As Integer) As String()
         Get
-            Return arrFiled(iFolder).FieldName
+            Return arrField(iFolder).FieldName
         End Get
     End Property
 
     ' Adds a record to folder iFolder, its values in the order of the folder's fields.
     Public Sub AddRecord(ByVal iFolder As Integer, ByVal arrValue() As String)
-        With arrFiled(iFolder).LVItem(0)
+        With arrField(iFolder).LVItem(0)
             ReDim Preserve .LVItem(.LVItem.Length)
             .LVItem(.LVItem.Length - 1) = New ListViewItem(arrValue)
         End With
@@ -157,8 +157,8 @@ Public Class EditDatabase
     Public Sub FillFolder(ByVal tv As TreeView)
         Dim dicNode As New Dictionary(Of String, TreeNode)
         tv.Nodes.Clear()
-        For i As Integer = 0 To arrFiled.Length - 1
-            Dim strLocation As String = arrFiled(i).LocationName(0)
+        For i As Integer = 0 To arrField.Length - 1
+            Dim strLocation As String = arrField(i).LocationName(0)
             Dim iPos As Integer = strLocation.LastIndexOf("\"c)
             Dim objNodes As TreeNodeCollection = tv.Nodes
             If iPos > 0 Then objNodes = dicNode(strLocation.Substring(0, iPos)).Nodes
@@ -167,7 +167,7 @@ Public Class EditDatabase
         Next
         tv.ExpandAll()
         If objTreeNode IsNot Nothing Then
-            tv.SelectedNode = dicNode(arrFiled(CInt(objTreeNode.Tag)).LocationName(0))
+            tv.SelectedNode = dicNode(arrField(CInt(objTreeNode.Tag)).LocationName(0))
         ElseIf tv.Nodes.Count > 0 Then
             tv.SelectedNode = tv.Nodes(0)
         End If
@@ -181,7 +181,7 @@ Public Class EditDatabase
         liv.Items.Clear()
         liv.Columns.Clear()
         If objNode Is Nothing Then Return
-        With arrFiled(CInt(objNode.Tag))
+        With arrField(CInt(objNode.Tag))
             For i As Integer = 0 To .FieldName.Length - 1
                 liv.Columns.Add(.FieldName(i), 100).Tag = CType(.FieldType(i), enuListViewColumnType)
             Next
@@ -194,7 +194,7 @@ Public Class EditDatabase
         If Not isChanged Then Return
         Dim arrLine As New List(Of String)
         arrLine.Add(objDatabaseFile.DatabaseName & strSplit & objDatabaseFile.DatabasePW & strSplit & Join(objDatabaseFile.DatabaseDescription, strSplit))
-        For Each objField As Field In arrFiled
+        For Each objField As Field In arrField
             Dim strLine As String = "F" & strSplit & objField.LocationName(0) & strSplit & objField.StyleName(0)
             For i As Integer = 0 To objField.FieldName.Length - 1
                 strLine &= strSplit & objField.FieldName(i) & strSplit & objField.FieldType(i)

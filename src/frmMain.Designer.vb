@@ -12,7 +12,7 @@ Partial Public Class frmMain
     Friend WithEvents Splitter1 As DevComponents.DotNetBar.ExpandableSplitter
     Friend WithEvents PanelLeft As System.Windows.Forms.Panel
     Friend WithEvents IL16 As System.Windows.Forms.ImageList
-    Friend WithEvents PanelDababaseName As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents PanelDatabaseName As DevComponents.DotNetBar.PanelEx
     Friend WithEvents lblDatabaseName As System.Windows.Forms.Label
     Friend WithEvents lkRestore As System.Windows.Forms.LinkLabel
     Friend WithEvents lkBackup As System.Windows.Forms.LinkLabel
