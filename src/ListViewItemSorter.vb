@@ -153,8 +153,8 @@ Friend Module ListViewItemSorter
 
             'Teil Strings anhand den Positionen in lstv1 
             'vergleichen und Resultat zurückgeben
-            arrStringsToSort = New String() {CType(CType(oX, ListViewItem).SubItems(Me.m_nColumn).Text, String), _
-            CType(CType(oY, ListViewItem).SubItems(Me.m_nColumn).Text, String)}
+            arrStringsToSort = New String() {CType(oX, ListViewItem).SubItems(Me.m_nColumn).Text, _
+            CType(oY, ListViewItem).SubItems(Me.m_nColumn).Text}
             ' Element 0 is X and element 1 is Y, and the sign of nResult depends on that order.
             Select Case Me.m_nColumnType
                 Case enuListViewColumnType.Text

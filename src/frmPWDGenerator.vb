@@ -176,7 +176,7 @@ Public Class frmPWDGenerator
 
             objRng.GetBytes(bt)
 
-            num = CInt(bt(0))
+            num = bt(0)
 
         Loop While (num >= tokens)
 
