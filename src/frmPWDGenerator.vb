@@ -135,7 +135,7 @@ Public Class frmPWDGenerator
     ''' This handles Click, not CheckedChanged, so setting chkAll.Checked in code leaves the enabled
     ''' state of the four boxes unchanged.
     ''' </summary>
-    Private Sub chkAll_CheckedChanged(ByVal sender As System.Object, _
+    Private Sub chkAll_Click(ByVal sender As System.Object, _
                                       ByVal e As System.EventArgs) Handles chkAll.Click
         If chkAll.Checked = True Then
             chkUCAZ.Checked = True
