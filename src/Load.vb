@@ -1,7 +1,4 @@
 Imports Microsoft.Win32
-''' <summary>
-''' Declares no members, so this module holds no state.
-''' </summary>
 Friend Module Load
 
     Sub Main()
